@@ -22,13 +22,24 @@ Friend Module Dialogos
 
     ''' <summary>Shows a new main window, with the welcome box's stored choice set or cleared first.</summary>
     Function AbreTablas(ByVal MuestraNoMas As Boolean) As Tablas
-        If MuestraNoMas Then
-            Registry.SetValue(Clave, "MuestraNoMas", 1)
-        Else
-            Registry.CurrentUser.CreateSubKey("Software\Elrevel Software\Multiplication Speed Booster").DeleteValue("MuestraNoMas", False)
-        End If
-        My.Forms.Tablas = Nothing
+        Cierra()
+        If MuestraNoMas Then Registry.SetValue(Clave, "MuestraNoMas", 1)
         My.Forms.Tablas.Show()
         Return My.Forms.Tablas
     End Function
+
+    ''' <summary>Closes the main window and clears the stored choice, as before a first start.</summary>
+    Sub Cierra()
+        My.Forms.Tablas = Nothing
+        Registry.CurrentUser.CreateSubKey("Software\Elrevel Software\Multiplication Speed Booster").DeleteValue("MuestraNoMas", False)
+    End Sub
 End Module
+
+''' <summary>Each test ends with no main window and no stored choice.</summary>
+Public MustInherit Class PruebaDeFormas
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cierra()
+    End Sub
+End Class

@@ -1,4 +1,5 @@
 Public Class FormasTests
+    Inherits PruebaDeFormas
 
     <Fact>
     Public Sub ElAcercaDeMuestraElProgramaYSuLogo()

@@ -1,4 +1,5 @@
 Public Class TablasTests
+    Inherits PruebaDeFormas
 
     ''' <summary>
     ''' Starts a quiz on the checked tables and answers it, wrong where Mal says so, after Antes has
