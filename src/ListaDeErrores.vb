@@ -153,6 +153,7 @@ Public Class ListaDeErrores
             Finally
                 'Asegura cerrar el StreamReader
                 streamAimprimir.Close()
+                fntTipoDeLetra.Dispose()
             End Try
 
         Catch ex As Exception
@@ -189,11 +190,11 @@ Public Class ListaDeErrores
 
             If blnEncabezado = True Then
                 'Establece el tamaño de letra para el título
+                fntTipoDeLetra.Dispose()
                 fntTipoDeLetra = New Font("Arial", 20)
                 'Establece el encabezado de la página
                 strLinea = "MULTIPLICATIONS TO REVIEW"
                 blnEncabezado = False
-                fntTipoDeLetra = New Font("Arial", 12)
             Else
                 'Lee una línea del archivo de texto
                 strLinea = streamAimprimir.ReadLine()
@@ -234,6 +235,8 @@ Public Class ListaDeErrores
             Select Case intPosX
                 Case 0
                     e.Graphics.DrawString(strLinea, fntTipoDeLetra, Brushes.Black, dNombrePosX, dNombrePosY, New StringFormat)
+                    fntTipoDeLetra.Dispose()
+                    fntTipoDeLetra = New Font("Arial", 12)
                     dCounter += 3
                 Case 1
                     e.Graphics.DrawString(strLinea, fntTipoDeLetra, Brushes.Black, dNombrePosX, dNombrePosY, New StringFormat)

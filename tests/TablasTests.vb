@@ -146,7 +146,9 @@ Public Class TablasTests
         ' Four missed products: three side by side in the columns at 50, 330 and 610, one below.
         Dim Hoja As Bitmap = Paginas(0).Image
         Dim Columna1 As List(Of Integer) = Tinta(Hoja, 0, 320)
-        Dim Columna2 As List(Of Integer) = Tinta(Hoja, 320, 600)
+        ' The 20-point title reaches over the second column; its rows end at the first gap.
+        Dim Titulo As Integer = Columna1.First(Function(y) Not Columna1.Contains(y + 1))
+        Dim Columna2 As List(Of Integer) = Tinta(Hoja, 320, 600).FindAll(Function(y) y > Titulo)
         Dim Columna3 As List(Of Integer) = Tinta(Hoja, 600, Hoja.Width)
         Assert.InRange(Columna1.Min(), 55, 80)
         Assert.InRange(Columna2.Max() - Columna2.Min(), 5, 25)
