@@ -1,6 +1,6 @@
 Public NotInheritable Class AcercaDe
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AcercaDe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Dar formato al título del cuadro de diálogo. (Tenga en cuenta que AssemblyInfo ha ocupado todo automáticamente desde el menú de proyecto).
         Dim ApplicationTitle As String
         ' An empty assembly title falls back to the assembly name for the dialog caption.

@@ -26,15 +26,15 @@ Public Class ListaDeErrores
 
         Dim Escritor As New StreamWriter(System.AppDomain.CurrentDomain.BaseDirectory & "\Memorizar.txt")
 
-        Dim x As Integer = 0, Primera As Boolean = True, Opcion As Boolean = True, Dificultad As String = Nothing
+        Dim x As Integer = 0, Primera As Boolean = True, Todas As Boolean = True, Dificultad As String = Nothing
 
-        Dim Aciertos As Integer, Correctas As Integer
+        Dim Preguntas As Integer, Correctas As Integer
 
-        Aciertos = Tablas.m_intTotalDePreguntas
+        Preguntas = Tablas.m_intTotalDePreguntas
         Correctas = Tablas.m_intTotalDePreguntas - Tablas.m_Errores
 
         ' Math.Round rounds halves to even: 7 of 8 gives 88 and 5 of 8 gives 62.
-        Dim Champion As Integer = Math.Round((Correctas / Aciertos) * 100)
+        Dim Porcentaje As Integer = Math.Round((Correctas / Preguntas) * 100)
 
         m_StrPath = System.AppDomain.CurrentDomain.BaseDirectory & "\Memorizar.txt"
 
@@ -58,15 +58,15 @@ Public Class ListaDeErrores
         Escritor.WriteLine("Selected Table(s): ")
 
         Do While x < 8
-            ' Multiplying Booleans acts as And here, so Opcion stays True only when all eight
+            ' Multiplying Booleans acts as And here, so Todas stays True only when all eight
             ' tables are checked.
-            Opcion = Opcion * Tablas.lstOpciones.GetItemChecked(x)
+            Todas = Todas * Tablas.lstOpciones.GetItemChecked(x)
             x += 1
         Loop
 
         x = 0
 
-        If Opcion = False Then 'Aprender solo las tablas seleccionadas
+        If Todas = False Then 'Aprender solo las tablas seleccionadas
             Do While x < 8
                 If Tablas.lstOpciones.GetItemChecked(x) Then
                     If Primera = True Then
@@ -106,11 +106,11 @@ Public Class ListaDeErrores
         Me.txtErrores.AppendText("Difficulty level: " & Dificultad & vbNewLine & vbNewLine)
         Escritor.WriteLine("Difficulty level: " & Dificultad)
 
-        Me.txtErrores.AppendText(Correctas & " of " & Aciertos & " correct" & vbNewLine & vbNewLine)
-        Escritor.WriteLine(Correctas & " of " & Aciertos & " correct")
+        Me.txtErrores.AppendText(Correctas & " of " & Preguntas & " correct" & vbNewLine & vbNewLine)
+        Escritor.WriteLine(Correctas & " of " & Preguntas & " correct")
 
-        Me.txtErrores.AppendText(Champion & " % correct")
-        Escritor.WriteLine(Champion & " % correct")
+        Me.txtErrores.AppendText(Porcentaje & " % correct")
+        Escritor.WriteLine(Porcentaje & " % correct")
 
         ' The file is closed here so the print handler can open the same file.
         Escritor.Close()
