@@ -58,9 +58,8 @@ Public Class ListaDeErrores
         Escritor.WriteLine("Selected Table(s): ")
 
         Do While x < 8
-            ' Multiplying Booleans acts as And here, so Todas stays True only when all eight
-            ' tables are checked.
-            Todas = Todas * Tablas.lstOpciones.GetItemChecked(x)
+            ' Todas stays True only when all eight tables are checked.
+            Todas = Todas And Tablas.lstOpciones.GetItemChecked(x)
             x += 1
         Loop
 
@@ -209,7 +208,7 @@ Public Class ListaDeErrores
                 ' Takes back one slot once, so the first line after the label sits one line below
                 ' it instead of two.
                 DarSaltoDeLinea = False
-                dCounter += -1
+                dCounter -= 1
             End If
 
 
@@ -249,7 +248,7 @@ Public Class ListaDeErrores
 
             If intPosX < 3 And STDTablas = False Then
                 intPosX += 1
-            Else :
+            Else
                 intPosX = 1
             End If
 
